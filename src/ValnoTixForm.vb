@@ -43,7 +43,7 @@ Public Class ValnoTixForm
         Dim loaded As Boolean = False
 
         Try
-            config = ConfigurationManager.OpenExeConfiguration(Path.Combine(Assembly.GetExecutingAssembly.Location.Substring(0, Assembly.GetExecutingAssembly.Location.LastIndexOf("\")), ProductExeToConfigure))
+            config = ConfigurationManager.OpenExeConfiguration(Path.Combine(Assembly.GetExecutingAssembly.Location.Substring(0, Assembly.GetExecutingAssembly.Location.LastIndexOf(Path.DirectorySeparatorChar)), ProductExeToConfigure))
             loaded = True
         Catch ex As Exception
             MsgBox("Failed to load configuration." + vbCrLf + ex.Message, vbOKOnly, "Error")
@@ -214,7 +214,7 @@ Public Class ValnoTixForm
     End Sub
 
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
-        Dim config As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(Path.Combine(Assembly.GetExecutingAssembly.Location.Substring(0, Assembly.GetExecutingAssembly.Location.LastIndexOf("\")), ProductExeToConfigure))
+        Dim config As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(Path.Combine(Assembly.GetExecutingAssembly.Location.Substring(0, Assembly.GetExecutingAssembly.Location.LastIndexOf(Path.DirectorySeparatorChar)), ProductExeToConfigure))
 
         Try
             config.AppSettings.Settings.Clear()
