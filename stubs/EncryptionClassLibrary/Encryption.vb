@@ -6,7 +6,7 @@ Imports System.Text
 
 Namespace Encryption
     ''' <summary>
-    ''' Bytes that are set and read as text or as Base64.
+    ''' Bytes that are set as text or as Base64 and read as text.
     ''' </summary>
     Public Class Data
         Friend Bytes As Byte() = New Byte() {}
