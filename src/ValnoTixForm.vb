@@ -291,19 +291,23 @@ Public Class ValnoTixForm
             Dim key As String = kNaCl
             Dim cipherText As Byte() = Convert.FromBase64String(EncryptedString)
 
-            Dim aesAlg As Aes = Aes.Create()
-            aesAlg.Key = Encoding.UTF8.GetBytes(key.PadRight(KeySize, "0"c).Substring(0, KeySize))
+            Using aesAlg As Aes = Aes.Create()
+                aesAlg.Key = Encoding.UTF8.GetBytes(key.PadRight(KeySize, "0"c).Substring(0, KeySize))
 
-            Dim iv As Byte() = New Byte(IvSize - 1) {}
-            Array.Copy(cipherText, iv, IvSize)
-            aesAlg.IV = iv
+                Dim iv As Byte() = New Byte(IvSize - 1) {}
+                Array.Copy(cipherText, iv, IvSize)
+                aesAlg.IV = iv
 
-            Dim decryptor As ICryptoTransform = aesAlg.CreateDecryptor(aesAlg.Key, aesAlg.IV)
-            Dim msDecrypt As New MemoryStream(cipherText, iv.Length, cipherText.Length - iv.Length)
-            Dim csDecrypt As New CryptoStream(msDecrypt, decryptor, CryptoStreamMode.Read)
-            Dim srDecrypt As New StreamReader(csDecrypt)
-
-            Return srDecrypt.ReadToEnd
+                Using decryptor As ICryptoTransform = aesAlg.CreateDecryptor(aesAlg.Key, aesAlg.IV)
+                    Using msDecrypt As New MemoryStream(cipherText, iv.Length, cipherText.Length - iv.Length)
+                        Using csDecrypt As New CryptoStream(msDecrypt, decryptor, CryptoStreamMode.Read)
+                            Using srDecrypt As New StreamReader(csDecrypt)
+                                Return srDecrypt.ReadToEnd
+                            End Using
+                        End Using
+                    End Using
+                End Using
+            End Using
         Catch
             Dim oProvider As New EncryptionClassLibrary.Encryption.Symmetric(EncryptionClassLibrary.Encryption.Symmetric.Provider.TripleDES)
             Dim oData As New EncryptionClassLibrary.Encryption.Data()
