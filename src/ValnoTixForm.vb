@@ -222,16 +222,16 @@ Public Class ValnoTixForm
             config.AppSettings.Settings.Add("aspnet:" & AppSettings.UseTaskFriendlySynchronizationContext.ToString, "true")
             config.AppSettings.Settings.Add(AppSettings.ForceRequestValidation.ToString, chkForceRequestValidation.Checked.ToString)
 
-            config.AppSettings.Settings.Add(AppSettings.AuthToken.ToString, EncryptInfo(txtAuthToken.Text.ToString, kNaCl))
-            config.AppSettings.Settings.Add(AppSettings.AuthTokenSecret.ToString, EncryptInfo(txtAuthTokenSecret.Text.ToString, kNaCl))
+            config.AppSettings.Settings.Add(AppSettings.AuthToken.ToString, EncryptInfo(txtAuthToken.Text, kNaCl))
+            config.AppSettings.Settings.Add(AppSettings.AuthTokenSecret.ToString, EncryptInfo(txtAuthTokenSecret.Text, kNaCl))
             config.AppSettings.Settings.Add(AppSettings.exportType.ToString, cboexportType.SelectedItem.ToString)
             config.AppSettings.Settings.Add(AppSettings.CreateLineForUnappliedAmt.ToString, chkCreateLineForUnappliedAmt.Checked.ToString)
-            config.AppSettings.Settings.Add(AppSettings.outfilePath.ToString, txtoutfilePath.Text.ToString)
-            config.AppSettings.Settings.Add(AppSettings.outfilePrefix.ToString, txtoutfilePrefix.Text.ToString)
-            config.AppSettings.Settings.Add(AppSettings.outfileSuffix.ToString, txtoutfileSuffix.Text.ToString)
-            config.AppSettings.Settings.Add(AppSettings.touchpointCRSuffix.ToString, txttouchpointCRSuffix.Text.ToString)
-            config.AppSettings.Settings.Add(AppSettings.touchpointApplSuffix.ToString, txttouchpointApplSuffix.Text.ToString)
-            config.AppSettings.Settings.Add(AppSettings.delimiter.ToString, txtdelimiter.Text.ToString)
+            config.AppSettings.Settings.Add(AppSettings.outfilePath.ToString, txtoutfilePath.Text)
+            config.AppSettings.Settings.Add(AppSettings.outfilePrefix.ToString, txtoutfilePrefix.Text)
+            config.AppSettings.Settings.Add(AppSettings.outfileSuffix.ToString, txtoutfileSuffix.Text)
+            config.AppSettings.Settings.Add(AppSettings.touchpointCRSuffix.ToString, txttouchpointCRSuffix.Text)
+            config.AppSettings.Settings.Add(AppSettings.touchpointApplSuffix.ToString, txttouchpointApplSuffix.Text)
+            config.AppSettings.Settings.Add(AppSettings.delimiter.ToString, txtdelimiter.Text)
 
             Try
                 config.AppSettings.Settings.Add(AppSettings.setTimeStamp.ToString, cbosetTimeStamp.SelectedItem.ToString)
@@ -248,15 +248,15 @@ Public Class ValnoTixForm
             End Try
 
             config.AppSettings.Settings.Add(AppSettings.tranName.ToString, cbotranName.SelectedItem.ToString)
-            config.AppSettings.Settings.Add(AppSettings.ConnectionString.ToString, EncryptInfo(txtConnectionString.Text.ToString, kNaCl))
+            config.AppSettings.Settings.Add(AppSettings.ConnectionString.ToString, EncryptInfo(txtConnectionString.Text, kNaCl))
 
-            config.AppSettings.Settings.Add(AppSettings.DSN_EPICOR_UID.ToString, EncryptInfo(txtDSN_EPICOR_UID.Text.ToString, kNaCl))
-            config.AppSettings.Settings.Add(AppSettings.DSN_EPICOR_PWD.ToString, EncryptInfo(txtDSN_EPICOR_PWD.Text.ToString, kNaCl))
+            config.AppSettings.Settings.Add(AppSettings.DSN_EPICOR_UID.ToString, EncryptInfo(txtDSN_EPICOR_UID.Text, kNaCl))
+            config.AppSettings.Settings.Add(AppSettings.DSN_EPICOR_PWD.ToString, EncryptInfo(txtDSN_EPICOR_PWD.Text, kNaCl))
 
-            config.AppSettings.Settings.Add(AppSettings.CLIENTSYSCONFIGPATH.ToString, txtCLIENTSYSCONFIGPATH.Text.ToString)
-            config.AppSettings.Settings.Add(AppSettings.CLIENTPATH.ToString, txtCLIENTPATH.Text.ToString)
+            config.AppSettings.Settings.Add(AppSettings.CLIENTSYSCONFIGPATH.ToString, txtCLIENTSYSCONFIGPATH.Text)
+            config.AppSettings.Settings.Add(AppSettings.CLIENTPATH.ToString, txtCLIENTPATH.Text)
             config.AppSettings.Settings.Add(AppSettings.KINETICCONNECTION.ToString, chkKINETICCONNECTION.Checked.ToString)
-            config.AppSettings.Settings.Add(AppSettings.KINETICCONNECTIONSTRING.ToString, EncryptInfo(txtKINETICCONNECTIONSTRING.Text.ToString, kNaCl))
+            config.AppSettings.Settings.Add(AppSettings.KINETICCONNECTIONSTRING.ToString, EncryptInfo(txtKINETICCONNECTIONSTRING.Text, kNaCl))
             config.AppSettings.Settings.Add(AppSettings.EnableLogging.ToString, chkEnableLogging.Checked.ToString)
 
             config.Save()
