@@ -288,11 +288,10 @@ Public Class ValnoTixForm
     Friend Function DecryptInfo(EncryptedString As String, Optional NaCl As String = kNaCl) As String
         Try
             If EncryptedString.Length = 0 Then Return String.Empty
-            Dim key As String = kNaCl
             Dim cipherText As Byte() = Convert.FromBase64String(EncryptedString)
 
             Using aesAlg As Aes = Aes.Create()
-                aesAlg.Key = Encoding.UTF8.GetBytes(key.PadRight(KeySize, "0"c).Substring(0, KeySize))
+                aesAlg.Key = Encoding.UTF8.GetBytes(kNaCl.PadRight(KeySize, "0"c).Substring(0, KeySize))
 
                 Dim iv As Byte() = New Byte(IvSize - 1) {}
                 Array.Copy(cipherText, iv, IvSize)
@@ -338,7 +337,6 @@ Public Class ValnoTixForm
 
     Private Function GetValidNumericFormatted(ByVal sValue As String, Optional ByVal totalLength As Integer = (-1), Optional ByVal decimalLength As Integer = (-1)) As Decimal
         Dim processValue As Decimal = 0.0
-        Dim getValidNumericFormatted_Ret As Decimal = 0.0
         Try
             processValue = CDec(IIf(String.IsNullOrEmpty(sValue), 0.0, sValue))
             If decimalLength > (-1) Then
@@ -359,8 +357,7 @@ Public Class ValnoTixForm
         Catch ex As Exception
             processValue = 0.0
         End Try
-        getValidNumericFormatted_Ret = processValue
-        Return getValidNumericFormatted_Ret
+        Return processValue
     End Function
 
     Private Sub cboexportType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboexportType.SelectedIndexChanged
